@@ -34,6 +34,29 @@ Partial Public Class FormMonitor
         Timer1.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Shows the product's live values; "--" in every label when none came.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Dim live As LiveValues = AVR_ReadLiveValues()
+        If comErr = 1 Then
+            For Each value As Label In {LabelRpm, LabelIgnAngle, LabelIgnMap, LabelGpo, Pickup_1, Pickup_2, Pickup_3, Vcc}
+                value.Text = "--"
+            Next
+            LabelRevLimit.Text = ""
+            Exit Sub
+        End If
+        LabelRpm.Text = live.Rpm
+        LabelIgnAngle.Text = live.IgnAngle.ToString("0.0")
+        LabelIgnMap.Text = live.IgnMap
+        LabelGpo.Text = If(live.Gpo, "ON", "OFF")
+        Pickup_1.Text = If(live.Pickup(0), "ON", "OFF")
+        Pickup_2.Text = If(live.Pickup(1), "ON", "OFF")
+        Pickup_3.Text = If(live.Pickup(2), "ON", "OFF")
+        Vcc.Text = live.Vcc.ToString("0.0")
+        LabelRevLimit.Text = If(live.RevLimit, "REV LIMIT", "")
+    End Sub
+
     Private Sub FormMonitor_Closing(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Closing
         Dim status As Integer
 
