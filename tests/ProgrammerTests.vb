@@ -53,6 +53,19 @@ Public Class ProgrammerTests
     End Sub
 
     <Fact>
+    Public Sub WriteReportsAByteThatTheProductDoesNotConfirm()
+        Ui.Run(Sub()
+                   Ui.StartConnected()
+                   AVR_SetAddress(511)
+                   AVR_WriteEeprom(&H5A)
+                   Assert.Equal(0, comErr)
+                   AVR_WriteEeprom(&H5A)
+                   Assert.Equal(1, comErr)
+                   Assert.Equal("5A", ReadEep(511, 1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReadBringsTheProgrammedCalibrationBack()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.StartConnected()
