@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.DataVisualization.Charting
-
 Module map_mod
     ''' <summary>
     ''' Makes one row of a map: count rpm cells for "rpm" or count angle cells for "angle", drawn

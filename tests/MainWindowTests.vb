@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class MainWindowTests
     <Fact>
     Public Sub StartShowsBothMapsWithTheirPointsAndChart()

@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' Needs the CUPS-PDF printer as the default printer (README.md, Printing); it writes to ~/PDF.
 ''' </summary>

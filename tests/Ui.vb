@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports System.Threading
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
