@@ -87,35 +87,35 @@ Module device_mod
 
         Try
             ' The static angle is stored in tenths, so 125 becomes 12.5.
-            Form1.StaticAngle.Text = Convert16StrToDec(dataString.Substring(STATIC_ANGLE_ADDR * 2, 4)) / 10
-            Form1.RevLimit1.Text = Convert16StrToDec(dataString.Substring(REV_LIMIT_1_ADDR * 2, 4))
-            Form1.RevLimit2.Text = Convert16StrToDec(dataString.Substring(REV_LIMIT_2_ADDR * 2, 4))
+            Form1.StaticAngle.Value = Convert16StrToDec(dataString.Substring(STATIC_ANGLE_ADDR * 2, 4)) / 10
+            Form1.RevLimit1.Value = Convert16StrToDec(dataString.Substring(REV_LIMIT_1_ADDR * 2, 4))
+            Form1.RevLimit2.Value = Convert16StrToDec(dataString.Substring(REV_LIMIT_2_ADDR * 2, 4))
             ' Delay compensation is stored divided by 10, so a stored 25 shows as 250.
-            Form1.DelayComp.Text = ConvertStrToDec(dataString.Substring(DELAY_COMP_ADDR * 2, 2)) * 10
-            Form1.IgnMap.Text = ConvertStrToDec(dataString.Substring(SELECTED_IGN_MAP_ADDR * 2, 2))
+            Form1.DelayComp.Value = ConvertStrToDec(dataString.Substring(DELAY_COMP_ADDR * 2, 2)) * 10
+            Form1.IgnMap.Value = ConvertStrToDec(dataString.Substring(SELECTED_IGN_MAP_ADDR * 2, 2))
             ' These literal offsets equal ANGLE_ADDR, ANGLE_ADDR + 24, REV_ADDR and REV_ADDR +
             ' 24.
             ShowAngleArray(Form1.Ign1Angle, 12, 24, dataString)
             ShowAngleArray(Form1.Ign2Angle, 12, 48, dataString)
             ShowRpmArray(Form1.Ign1Rpm, 12, 72, dataString)
             ShowRpmArray(Form1.Ign2Rpm, 12, 96, dataString)
-            Form1.NrIgnPointsMap1.Text = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_1_ADDR * 2, 2))
-            Form1.NrIgnPointsMap2.Text = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_2_ADDR * 2, 2))
+            Form1.NrIgnPointsMap1.Value = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_1_ADDR * 2, 2))
+            Form1.NrIgnPointsMap2.Value = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_2_ADDR * 2, 2))
             ' Advance is a signed byte in tenths, so it can show a negative angle.
-            Form1.Advance1.Text = ConvertStrToSignedDec(dataString.Substring(ADVANCE_1_ADDR * 2, 2)) / 10
-            Form1.Advance2.Text = ConvertStrToSignedDec(dataString.Substring(ADVANCE_2_ADDR * 2, 2)) / 10
+            Form1.Advance1.Value = ConvertStrToSignedDec(dataString.Substring(ADVANCE_1_ADDR * 2, 2)) / 10
+            Form1.Advance2.Value = ConvertStrToSignedDec(dataString.Substring(ADVANCE_2_ADDR * 2, 2)) / 10
             Form1.IgnMapSw.Checked = ConvertStrToDec(dataString.Substring(IGN_MAP_SW_ADDR * 2, 2)) <> 0
             Form1.HighLevelStop.Checked = ConvertStrToDec(dataString.Substring(STOP_SW_MODE_ADDR * 2, 2)) <> 0
             Form1.LatchingStop.Checked = ConvertStrToDec(dataString.Substring(LATCHING_STOP_ENABLE_ADDR * 2, 2)) <> 0
-            Form1.MinStartingRpm.Text = Convert16StrToDec(dataString.Substring(MIN_STARTING_RPM_ADDR * 2, 4))
-            Form1.NrRevsWithoutIgn.Text = ConvertStrToDec(dataString.Substring(NR_REVS_WITHOUT_IGN_ADDR * 2, 2))
+            Form1.MinStartingRpm.Value = Convert16StrToDec(dataString.Substring(MIN_STARTING_RPM_ADDR * 2, 4))
+            Form1.NrRevsWithoutIgn.Value = ConvertStrToDec(dataString.Substring(NR_REVS_WITHOUT_IGN_ADDR * 2, 2))
             ' The stored byte is used directly as the list index; a value outside the combo's
             ' items makes the assignment throw, which ends the load.
             Form1.PickupType.SelectedIndex = ConvertStrToDec(dataString.Substring(PICKUP_TYPE_ADDR * 2, 2))
             Form1.TriggerMode.SelectedIndex = ConvertStrToDec(dataString.Substring(TRIGGER_MODE_ADDR * 2, 2))
             Form1.GpoInvert.Checked = ConvertStrToDec(dataString.Substring(GPO_INVERT_ADDR * 2, 2)) <> 0
-            Form1.GpoRpm1.Text = Convert16StrToDec(dataString.Substring(GPO_RPM_ADDR * 2, 4))
-            Form1.GpoRpm2.Text = Convert16StrToDec(dataString.Substring((GPO_RPM_ADDR + 2) * 2, 4))
+            Form1.GpoRpm1.Value = Convert16StrToDec(dataString.Substring(GPO_RPM_ADDR * 2, 4))
+            Form1.GpoRpm2.Value = Convert16StrToDec(dataString.Substring((GPO_RPM_ADDR + 2) * 2, 4))
             Form1.WastedSpark.Checked = ConvertStrToDec(dataString.Substring(WASTED_SPARK_ADDR * 2, 2)) <> 0
         Catch
             MsgBox("Some data points exceeds limits.", , "Error!")

@@ -90,6 +90,13 @@ Public Class CalibrationTests
                    Assert.Equal({1, 0}, {main.PickupType.SelectedIndex, main.TriggerMode.SelectedIndex})
                    Assert.Equal({11600D, 16D, 13800D, 15.6D}, {Ui.Cell(main.Ign1Rpm.Rpm, 12).Value, Ui.Cell(main.Ign1Angle.Angle, 12).Value, Ui.Cell(main.Ign2Rpm.Rpm, 12).Value, Ui.Cell(main.Ign2Angle.Angle, 12).Value})
                    Assert.Equal(8, main.ChartIgnMap.Series(0).Points.Count)
+
+                   ' A second file in the same window: 10 points in map 1, Min Starting Rpm 300.
+                   Dim second As String = saved.Remove(NR_IGN_POINTS_1_ADDR * 2, 2).Insert(NR_IGN_POINTS_1_ADDR * 2, "0A").Remove(MIN_STARTING_RPM_ADDR * 2, 4).Insert(MIN_STARTING_RPM_ADDR * 2, "012C")
+                   IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace(saved, second))
+                   Assert.Empty(Open(main, file))
+                   Assert.Equal(second, CollectCalibration())
+                   Assert.Equal(10, main.ChartIgnMap.Series(0).Points.Count)
                End Sub)
     End Sub
 
