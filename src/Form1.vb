@@ -72,7 +72,7 @@ Public Class Form1
 
         Dim SaveString As String
         ' The integer 427 is converted to the text "427". The Open handler rejects files whose DC:
-        ' value is not this same number.
+        ' value is not this same text.
         Dim strProductCode As String = 427
 
         If (ControlRpmPointsMap1() = 1) Then
@@ -180,7 +180,7 @@ Public Class Form1
             Exit Sub
         End Try
 
-        If strFileContent.Substring(ValuePos, ValueLen) <> 427 Then
+        If strFileContent.Substring(ValuePos, ValueLen) <> "427" Then
             MsgBox("Incompatible data!", vbOKOnly, "Error!")
             Exit Sub
         End If
@@ -197,7 +197,7 @@ Public Class Form1
             ValuePos += 3
             TextBoxDescription.Text = strFileContent.Substring(ValuePos, 16)
             IgnMapSw.Focus()
-            ValuePos = 0
+            ValuePos += 16
             While strFileContent.Substring(CInt(ValuePos), 3) <> "ED:"
                 ValuePos += 1
             End While
@@ -333,8 +333,9 @@ l1:
         GoTo l2
 
 l1:
-        ' On error, this jumps past l2, so nothing from the failed read is shown in the form.
-        If comErr = 1 Then LabelRead.BackColor = System.Drawing.Color.Salmon : LabelRead.Text = "error" : GoTo l3
+        ' On error, this jumps past l2, so nothing from the failed read is shown in the form; the
+        ' functions are enabled again.
+        If comErr = 1 Then LabelRead.BackColor = System.Drawing.Color.Salmon : LabelRead.Text = "error" : EnableAllFunctions(True) : GoTo l3
 l2:
         TextBoxDescription.Text = Str
         TextBoxDescription.Select(0, 0)
@@ -584,9 +585,12 @@ l1:
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
     '-------------------------------------------------------------------------
     Private Sub printDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDocument1.PrintPage

@@ -83,6 +83,11 @@ Public Class ProgrammerTests
                    Assert.Equal("Track day       ", main.TextBoxDescription.Text)
                    Assert.Equal(-2.5D, main.Advance2.Value)
                    Assert.Equal(programmed, CollectCalibration())
+
+                   Standin("UNPLUGGED", "1")
+                   main.ButtonRead.PerformClick()
+                   Assert.Equal("error", main.LabelRead.Text)
+                   Assert.True(main.TabControl1.Enabled AndAlso main.TextBoxDescription.Enabled)
                End Sub)
     End Sub
 
