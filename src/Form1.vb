@@ -71,9 +71,9 @@ Public Class Form1
     Private Sub SaveAsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
 
         Dim SaveString As String
-        ' The integer 427 is converted to the text "427". The Open handler rejects files whose DC:
-        ' value is not this same text.
-        Dim strProductCode As String = 427
+        ' The integer DEVICE_CODE is converted to its text, "427". The Open handler rejects files
+        ' whose DC: value is not this same text.
+        Dim strProductCode As String = DEVICE_CODE
 
         If (ControlRpmPointsMap1() = 1) Then
             MsgBox("Check RPM points in ignition map #1!", vbOKOnly, "Error!")
@@ -87,7 +87,7 @@ Public Class Form1
 
         ' Each header value ends with a space before the newline. Open reads the DC: value up to
         ' the first space, so that space is its terminator.
-        SaveString = "DN:PDCI-MS20 " & vbNewLine
+        SaveString = "DN:" & DEVICE_NAME & " " & vbNewLine
         SaveString = SaveString & "DC:" & strProductCode & " " + vbNewLine
         ' Pads the description box itself to exactly 16 characters, because Open takes exactly 16
         ' characters after D1:. For example, "Race" (length 4) gets j = 5..16, which adds 12
@@ -180,7 +180,7 @@ Public Class Form1
             Exit Sub
         End Try
 
-        If strFileContent.Substring(ValuePos, ValueLen) <> "427" Then
+        If strFileContent.Substring(ValuePos, ValueLen) <> CStr(DEVICE_CODE) Then
             MsgBox("Incompatible data!", vbOKOnly, "Error!")
             Exit Sub
         End If
@@ -279,7 +279,7 @@ Public Class Form1
         Application.DoEvents()
         ' Verification compares the full read-back string with Str character for character. Any
         ' difference marks an error, and the new settings are not applied.
-        If (Str = ReadAllEep(139)) Then
+        If (Str = ReadAllEep(LAST_AVR_ADDR)) Then
             AVR_ApplyNewSettings()
         Else
             comErr = 1
@@ -308,11 +308,11 @@ l1:
         Timer1.Enabled = False
         EnableAllFunctions(False)
 
-        Str = ReadDescriptionFromAvr(0)
+        Str = ReadDescriptionFromAvr(DESCRIPTION_ADDR)
 
         ' Two reads of the description must return the same text; a mismatch is treated as comErr
         ' 1.
-        If Str <> ReadDescriptionFromAvr(0) Then comErr = 1 : GoTo l1
+        If Str <> ReadDescriptionFromAvr(DESCRIPTION_ADDR) Then comErr = 1 : GoTo l1
 
         ProgressBar.Value = 0
         ProgressBar.Visible = True
@@ -321,12 +321,12 @@ l1:
         LabelRead.Text = "reading"
         Application.DoEvents()
         ' Reads the same 139 bytes from address 0 that ButtonProgram writes.
-        Rd = ReadEep(0, 139, ProgressBar)
+        Rd = ReadEep(0, LAST_AVR_ADDR, ProgressBar)
         If comErr = 1 Then GoTo l1
         LabelRead.BackColor = System.Drawing.Color.Gold
         LabelRead.Text = "verifying"
         Application.DoEvents()
-        If Rd <> ReadEep(0, 139, ProgressBar) Then comErr = 1
+        If Rd <> ReadEep(0, LAST_AVR_ADDR, ProgressBar) Then comErr = 1
         If comErr = 1 Then GoTo l1
         LabelRead.BackColor = System.Drawing.Color.LightGreen
         LabelRead.Text = "ok"
@@ -401,8 +401,8 @@ l1:
             ' Read and Program are enabled only when the identity string from AVR_ReadDeviceIdent
             ' exactly matches this expected text; any other connected device is shown as not
             ' supported.
-            If AvrDeviceVerTxt = "PDCI-MS20" Then TextBoxAVRconnect.Text = AvrDeviceVerTxt : ButtonRead.Enabled = True : ButtonProgram.Enabled = True
-            If AvrDeviceVerTxt <> "PDCI-MS20" Then TextBoxAVRconnect.Text = "not supported" : ButtonRead.Enabled = False : ButtonProgram.Enabled = False
+            If AvrDeviceVerTxt = DEVICE_NAME Then TextBoxAVRconnect.Text = AvrDeviceVerTxt : ButtonRead.Enabled = True : ButtonProgram.Enabled = True
+            If AvrDeviceVerTxt <> DEVICE_NAME Then TextBoxAVRconnect.Text = "not supported" : ButtonRead.Enabled = False : ButtonProgram.Enabled = False
             TextBoxSoftwareVer.BackColor = Drawing.Color.SkyBlue
             TextBoxSoftwareVer.Text = AvrSoftwareVer
         End If

@@ -93,12 +93,10 @@ Module device_mod
             ' Delay compensation is stored divided by 10, so a stored 25 shows as 250.
             Form1.DelayComp.Value = ConvertStrToDec(dataString.Substring(DELAY_COMP_ADDR * 2, 2)) * 10
             Form1.IgnMap.Value = ConvertStrToDec(dataString.Substring(SELECTED_IGN_MAP_ADDR * 2, 2))
-            ' These literal offsets equal ANGLE_ADDR, ANGLE_ADDR + 24, REV_ADDR and REV_ADDR +
-            ' 24.
-            ShowAngleArray(Form1.Ign1Angle, 12, 24, dataString)
-            ShowAngleArray(Form1.Ign2Angle, 12, 48, dataString)
-            ShowRpmArray(Form1.Ign1Rpm, 12, 72, dataString)
-            ShowRpmArray(Form1.Ign2Rpm, 12, 96, dataString)
+            ShowAngleArray(Form1.Ign1Angle, Form1.NrOfIgnControls, ANGLE_ADDR, dataString)
+            ShowAngleArray(Form1.Ign2Angle, Form1.NrOfIgnControls, ANGLE_ADDR + 24, dataString)
+            ShowRpmArray(Form1.Ign1Rpm, Form1.NrOfIgnControls, REV_ADDR, dataString)
+            ShowRpmArray(Form1.Ign2Rpm, Form1.NrOfIgnControls, REV_ADDR + 24, dataString)
             Form1.NrIgnPointsMap1.Value = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_1_ADDR * 2, 2))
             Form1.NrIgnPointsMap2.Value = ConvertStrToDec(dataString.Substring(NR_IGN_POINTS_2_ADDR * 2, 2))
             ' Advance is a signed byte in tenths, so it can show a negative angle.
