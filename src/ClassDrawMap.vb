@@ -23,7 +23,6 @@ Public Class ClassDrawMap
     Public Sub DrawPointLabel(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         For i As Integer = 0 To NrOfControls - 1
             Dim lbl As New Label
-            Dim text As String = ""
             lbl.Font = New Font(0, 8)
             ' Rebuilds the font from the one just set so that its style is Regular.
             lbl.Font = New Font(lbl.Font, FontStyle.Regular)
@@ -32,8 +31,7 @@ Public Class ClassDrawMap
             lbl.Left = left + (i * (componentWidth - 1))
             lbl.Top = top
             lbl.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-            text = CStr(i + 1)
-            lbl.Text = text
+            lbl.Text = CStr(i + 1)
             forma.Controls.Add(lbl)
         Next
     End Sub

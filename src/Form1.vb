@@ -141,7 +141,7 @@ Public Class Form1
     ''' description after D1: and hands everything after ED: to ShowCalibration.
     ''' </summary>
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        Dim Pos, ValuePos, ValueLen As UInt32
+        Dim ValuePos, ValueLen As UInt32
         Dim strFileContent As String = ""
 
         With OpenFileDialog1
@@ -220,9 +220,8 @@ Public Class Form1
 
         Dim i, p As UInt32
         Dim cc As Byte
-        Dim Rd, Str As String
+        Dim Str As String
         Dim EepBuf(2048) As Byte
-        Rd = ""
         ' With no programmer connected, it skips to l1, which only hides the progress bar and
         ' re-enables the timer.
         If ftConnectStatus = 0 Then GoTo l1
@@ -265,7 +264,7 @@ Public Class Form1
                 p += 1
                 cc = 0
             Else
-                AVR_SetAddress(CInt(p + 0))
+                AVR_SetAddress(p)
                 cc += 1
                 If cc = 3 Then comErr = 1 : Exit Do
             End If

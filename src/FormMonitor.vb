@@ -13,13 +13,11 @@ Partial Public Class FormMonitor
     End Sub
 
     Private Sub Button_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Exit.Click
-        Dim status As Integer
-
         ExitButton = 1
         ' This check makes a second click do nothing once the timer is stopped; Close then raises
         ' Closing, which repeats the purge and the re-enabling.
         If Timer1.Enabled = True Then
-            status = FT_Purge(ftHandle, 1)
+            FT_Purge(ftHandle, 1)
             Timer1.Enabled = False
             Form1.Enabled = True
             Form1.Timer1.Enabled = True
@@ -58,9 +56,7 @@ Partial Public Class FormMonitor
     End Sub
 
     Private Sub FormMonitor_Closing(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Closing
-        Dim status As Integer
-
-        status = FT_Purge(ftHandle, 1)
+        FT_Purge(ftHandle, 1)
         Timer1.Enabled = False
         Form1.Enabled = True
         Form1.Timer1.Enabled = True

@@ -49,7 +49,6 @@ Module device_mod
     ''' is character 60. Values are stored in tenths, so a stored 150 shows as 15.0 degrees.
     ''' </summary>
     Private Sub ShowAngleArray(ByVal array As ClassDrawMap, ByVal NrOfControls As Integer, ByVal addr As UInt16, ByVal dString As String)
-        Dim tmpVal As Integer = 0
         Dim tmpCtr As NumericUpDown
 
         With array
@@ -65,7 +64,6 @@ Module device_mod
     ''' Uses the same layout as ShowAngleArray, but RPM values are stored unscaled.
     ''' </summary>
     Private Sub ShowRpmArray(ByVal array As ClassDrawMap, ByVal NrOfControls As Integer, ByVal addr As UInt16, ByVal dString As String)
-        Dim tmpVal As Integer = 0
         Dim tmpCtr As NumericUpDown
 
         With array
@@ -83,8 +81,6 @@ Module device_mod
     ''' Fields already set keep their new values.
     ''' </summary>
     Public Sub ShowCalibration(ByVal dataString As String)
-        Dim tmpVal As Integer = 0
-
         Try
             ' The static angle is stored in tenths, so 125 becomes 12.5.
             Form1.StaticAngle.Value = Convert16StrToDec(dataString.Substring(STATIC_ANGLE_ADDR * 2, 4)) / 10
